@@ -265,7 +265,7 @@ Public Class usPluginUhr
                 If File.Exists(hindergrundbild) Then
                     ' GetThumbnailImage scales the file to the box, so the image always covers
                     ' exactly the control's width and height whatever its own size.
-                    bmp = Image.FromFile(hindergrundbild).GetThumbnailImage(sender.Width, sender.Height, Nothing, IntPtr.Zero)
+                    bmp = Image.FromFile(Path.GetFullPath(hindergrundbild)).GetThumbnailImage(sender.Width, sender.Height, Nothing, IntPtr.Zero)
                 Else
                     ' A missing file falls back to the same generated face as "none".
                     bmp = New Bitmap(CInt(sender.Width), CInt(sender.Height))
@@ -767,7 +767,7 @@ Public Class usPluginUhr
         If Not My.Settings.DigitalHintergrundBild = "" Then
             If File.Exists(My.Settings.DigitalHintergrundBild) Then
                 setup.chkDigitaHintergrundbild.Checked = True
-                tpDigitalUhr.BackgroundImage = Image.FromFile(My.Settings.DigitalHintergrundBild)
+                tpDigitalUhr.BackgroundImage = Image.FromFile(Path.GetFullPath(My.Settings.DigitalHintergrundBild))
             End If
         Else
             tpDigitalUhr.BackgroundImage = Nothing

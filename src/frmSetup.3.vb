@@ -42,6 +42,10 @@ Partial Public Class frmSetup
         Me.txtDigitalHindergrundbild.Text = Application.StartupPath & "\Plugins\img\Blauu.jpg"
     End Sub
 
+    Private Sub btnDigitalUhrBildClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDigitalUhrBildClear.Click
+        Me.txtDigitalHindergrundbild.Text = ""
+    End Sub
+
 
     Private Sub btnDigitalTextNeuerStyle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDigitalTextNeuerStyle.Click
         Try
@@ -285,6 +289,20 @@ Partial Public Class frmSetup
         End If
     End Sub
 
+    Private Sub btnAnalogUhrSoundClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnalogUhrSoundClear.Click
+        Me.txtAnalogAlarm.Text = ""
+    End Sub
+
+    Private Sub btnSelectAnalogTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectAnalogTest.Click
+        ' Plays the chosen sound once, as the quarter-hour chime does. A path that names no file
+        ' gets btnOK's message.
+        If IO.File.Exists(Me.txtAnalogAlarm.Text) Then
+            My.Computer.Audio.Play(Me.txtAnalogAlarm.Text)
+        Else
+            MessageBox.Show("Der Pfad des Alarmsounds ist ungültig!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
     Private Sub btnAnalogSekundenzeigerLängeStandard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnalogSekundenzeigerLängeStandard.Click
         ' Setting Value outside the control's Minimum and Maximum throws. These default numbers
         ' must therefore lie within the range set for each control.
@@ -360,6 +378,10 @@ Partial Public Class frmSetup
         ' As with the digital clock, only the default path is filled in. Whether the file exists
         ' is not checked here.
         Me.txtAnalogHindergrundbild.Text = Application.StartupPath & "\Plugins\img\ziffernblatt.png"
+    End Sub
+
+    Private Sub btnAnalogUhrBildClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnalogUhrBildClear.Click
+        Me.txtAnalogHindergrundbild.Text = ""
     End Sub
 
     ''' <summary>

@@ -675,6 +675,24 @@ Partial Public Class frmSetup
         AnalogUhrHäckchenEntfernen()
     End Sub
 
+    ''' <summary>
+    ''' Keeps btnOK's test live: the mark beside each path field shows the tick while its text
+    ''' names an existing file, and is hidden otherwise. The dialog, its tabs and the first analog
+    ''' page run it as they come into view, so the marks are right before the first tick.
+    ''' </summary>
+    Private Sub tmrEingabenPrüfen_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrEingabenPrüfen.Tick, Me.Shown, tbcPluginUhren.Enter, pnlEinstellungen1von3.Paint
+        PfadMarkieren(txtDigitalHindergrundbild, picboxDigitalHindergrundbild)
+        PfadMarkieren(txtAnalogHindergrundbild, picboxAnalogHindergrundbild)
+        PfadMarkieren(txtAnalogAlarm, picboxAnalogAlarm)
+    End Sub
+
+    Private Sub PfadMarkieren(ByVal txtPfad As TextBox, ByVal picboxMarke As PictureBox)
+        If picboxMarke.Image Is Nothing Then
+            picboxMarke.Image = My.Resources.ok_16_16
+        End If
+        picboxMarke.Visible = File.Exists(txtPfad.Text)
+    End Sub
+
 #Region "Analog Uhr"
     ''' <summary>
     ''' Focusing any size field marks the style as custom. If that selects the "Benutzerdefiniert"
@@ -752,25 +770,40 @@ Partial Public Class frmSetup
 
 #End Region
 
-    Private Sub picboxAnalogFarbeinstellungenLöscheStyle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picboxAnalogFarbeinstellungenLöscheStyle.Click
+    Private Sub picboxAnalogFarbeinstellungenLöscheStyle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picboxAnalogFarbeinstellungenLöscheStyle.Click, picboxAnalogEinstellungenLöscheStyle.Click, picboxDigitalTextLöscheStyle.Click
+        ' Each waste bin deletes the style chosen in the combo beside it: colours (.dsc), sizes
+        ' (.dsng) or digital text (.dtxt).
+        Dim cmbStyle As ComboBox = cmbAnalogFarbenStyle
+        Dim strStyleDatei As String = "AnalogUhr\{0}.dsc"
+        If sender Is picboxAnalogEinstellungenLöscheStyle Then
+            cmbStyle = cmbAnalogEinstellungenStyle
+            strStyleDatei = "AnalogUhr\{0}.dsng"
+        ElseIf sender Is picboxDigitalTextLöscheStyle Then
+            cmbStyle = cmbDigitalTextFarbenSytle
+            strStyleDatei = "DigitalUhr\{0}.dtxt"
+        End If
         ' The two built-in entries have no file and cannot be deleted.
-        If cmbAnalogFarbenStyle.Text = "Benutzerdefiniert" Or cmbAnalogFarbenStyle.Text = "Standard" Then
+        If cmbStyle.Text = "Benutzerdefiniert" Or cmbStyle.Text = "Standard" Then
             MessageBox.Show("Diese Styles kann man nicht löschen!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            If MessageBox.Show("Möchten Sie das Style """ & cmbAnalogFarbenStyle.Text & """ löschen?", "Style löschen", MessageBoxButtons.YesNo) = DialogResult.Yes Then
+            If MessageBox.Show("Möchten Sie das Style """ & cmbStyle.Text & """ löschen?", "Style löschen", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 Dim strStylePath As String
                 ' The path is built from the shown style name. A file is found only when its file
                 ' name equals the Name read from it; otherwise the "not found" branch runs.
-                strStylePath = Application.StartupPath & "\Designs\AnalogUhr\" & cmbAnalogFarbenStyle.Text & ".dsc"
+                strStylePath = Application.StartupPath & "\Designs\" & String.Format(strStyleDatei, cmbStyle.Text)
                 If File.Exists(strStylePath) = True Then
                     Try
                         File.Delete(strStylePath)
-                        ' This rebuilds both style lists from disk, but it also reloads every
-                        ' field, checkbox and size from My.Settings, so unsaved edits on the
-                        ' analog tab are lost. Standard is set afterwards because the deleted name
-                        ' is no longer in the list.
-                        AnalogUhrWerte_Intialsieren()
-                        cmbAnalogFarbenStyle.Text = "Standard"
+                        ' This rebuilds the style lists of that clock from disk, but it also
+                        ' reloads every field, checkbox and size from My.Settings, so unsaved
+                        ' edits on its tab are lost. Standard is set afterwards because the
+                        ' deleted name is no longer in the list.
+                        If cmbStyle Is cmbDigitalTextFarbenSytle Then
+                            DigitalUhrWerte_Intialsieren()
+                        Else
+                            AnalogUhrWerte_Intialsieren()
+                        End If
+                        cmbStyle.Text = "Standard"
                     Catch
                         ' A failure in the re-scan lands here too, after the file is already
                         ' deleted.

@@ -185,9 +185,7 @@ Public MustInherit Class UhrTest
     ''' <summary>Types datei into the file name field of the next file dialog and opens it.</summary>
     Protected Shared Sub DateiWählen(ByVal datei As String)
         Antworten(Sub(box)
-                      Dim felder As New List(Of Control)(box.Controls.Cast(Of Control)())
-                      Dim name As ComboBox = felder.OfType(Of ComboBox)().First(Function(c) c.Text = "")
-                      name.Text = datei
+                      box.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = datei
                       box.AcceptButton.PerformClick()
                   End Sub)
     End Sub

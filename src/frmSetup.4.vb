@@ -370,6 +370,7 @@ Partial Public Class frmSetup
     ''' </summary>
     Private Sub AnalogUhrWerteSichernOK()
         My.Settings.AnalogUhrUhrStyleRahmen = cmbAnalogEinstellungenStyle.Text
+        My.Settings.AnalogUhrFarbSettings = cmbAnalogFarbenStyle.Text
         If chkAnalogDatumAnzeigen.Checked = True Then
             m_AnalogUhrDatum = True
         Else

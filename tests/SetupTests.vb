@@ -261,6 +261,12 @@ Public Class SetupTests
         Assert.Equal(Color.Red.ToArgb, Einstellungen.AnalogUhrRahmenFarbe.ToArgb)
         Assert.Equal(Color.Red.ToArgb, Einstellungen.AnalogUhrSekundenzeigerFarbe.ToArgb)
         Assert.Equal(Color.White, Einstellungen.AnalogUhrZiffernblatFarbe)
+        ' At the next start the analog tab shows the saved style, and OK keeps its colours.
+        Einstellen(UhrStarten(), Sub(setup)
+                                     AnalogSeite(setup, 1)
+                                     setup.btnOK.PerformClick()
+                                 End Sub)
+        Assert.Equal(Color.Red.ToArgb, Einstellungen.AnalogUhrRahmenFarbe.ToArgb)
         Einstellen(uhr, Sub(setup)
                             setup.cmbAnalogFarbenStyle.SelectedItem = "Probe"
                             Assert.Equal(Color.Red.ToArgb, setup.AnalogUhrZiffernblatFarbe.ToArgb)

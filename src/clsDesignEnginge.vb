@@ -34,39 +34,42 @@ Public Class clsDesignEnginge
             ' below.
             Dim objFs As New FileStream(FN, FileMode.Open, FileAccess.Read, FileShare.None)
             Dim r As New StreamReader(objFs)
-            ' The first line is always the name, whatever the extension. Each further ReadLine
-            ' needs its line: in a file shorter than its group, Trim runs on the Nothing
-            ' returned at end of file and throws.
-            m_name = r.ReadLine.Trim
-            ' Only the group named by the extension is read, and the fields of the other two
-            ' groups stay Nothing. With no dot in the path, LastIndexOf gives -1 and the whole
-            ' path is compared, which matches no group, so only the name is read.
-            If FN.Substring(FN.LastIndexOf(".") + 1).ToLower.Trim = "dsc" Then
-                m_AnalogUhrRahmenFarbe = r.ReadLine.Trim
-                m_AnalogUhrZiffernblatFarbe = r.ReadLine.Trim
-                m_AnalogUhrMittelpunktFarbe = r.ReadLine.Trim
-                m_AnalogUhrMinutenzeigerFarbe = r.ReadLine.Trim
-                m_AnalogUhrStundenzeigerFarbe = r.ReadLine.Trim
-                m_AnalogUhrSekundenzeigerFarbe = r.ReadLine.Trim
-            ElseIf FN.Substring(FN.LastIndexOf(".") + 1).ToLower.Trim = "dsng" Then
-                ' The thickness lines run frame, second, hour, minute, but the length lines
-                ' below run second, minute, hour. Save writes the same order, so change both
-                ' together or existing files load into the wrong hands.
-                m_AnalogUhrRahmenDicke = r.ReadLine.Trim
-                m_AnalogUhrSekundenzeigerDicke = r.ReadLine.Trim
-                m_AnalogUhrStundenzeigerDicke = r.ReadLine.Trim
-                m_AnalogUhrMinutenzeigerDicke = r.ReadLine.Trim
-                m_AnalogUhrMittelpunktGroesse = r.ReadLine.Trim
-                m_AnalogUhrSekundenzeigerLängeProzent = r.ReadLine.Trim
-                m_AnalogUhrMinutenzeigerLängeProzent = r.ReadLine.Trim
-                m_AnalogUhrStundenzeigerLängeProzent = r.ReadLine.Trim
-            ElseIf FN.Substring(FN.LastIndexOf(".") + 1).ToLower.Trim = "dtxt" Then
-                m_DigitalSchriftFarbe = r.ReadLine.Trim
-                m_DigitalHintergrundFarbe = r.ReadLine.Trim
-                m_DigitalSchriftart = r.ReadLine.Trim
-            End If
-            r.Close()
-            objFs.Close()
+            Try
+                ' The first line is always the name, whatever the extension. Each further ReadLine
+                ' needs its line: in a file shorter than its group, Trim runs on the Nothing
+                ' returned at end of file and throws, and Finally still closes the file.
+                m_name = r.ReadLine.Trim
+                ' Only the group named by the extension is read, and the fields of the other two
+                ' groups stay Nothing. With no dot in the path, LastIndexOf gives -1 and the whole
+                ' path is compared, which matches no group, so only the name is read.
+                If FN.Substring(FN.LastIndexOf(".") + 1).ToLower.Trim = "dsc" Then
+                    m_AnalogUhrRahmenFarbe = r.ReadLine.Trim
+                    m_AnalogUhrZiffernblatFarbe = r.ReadLine.Trim
+                    m_AnalogUhrMittelpunktFarbe = r.ReadLine.Trim
+                    m_AnalogUhrMinutenzeigerFarbe = r.ReadLine.Trim
+                    m_AnalogUhrStundenzeigerFarbe = r.ReadLine.Trim
+                    m_AnalogUhrSekundenzeigerFarbe = r.ReadLine.Trim
+                ElseIf FN.Substring(FN.LastIndexOf(".") + 1).ToLower.Trim = "dsng" Then
+                    ' The thickness lines run frame, second, hour, minute, but the length lines
+                    ' below run second, minute, hour. Save writes the same order, so change both
+                    ' together or existing files load into the wrong hands.
+                    m_AnalogUhrRahmenDicke = r.ReadLine.Trim
+                    m_AnalogUhrSekundenzeigerDicke = r.ReadLine.Trim
+                    m_AnalogUhrStundenzeigerDicke = r.ReadLine.Trim
+                    m_AnalogUhrMinutenzeigerDicke = r.ReadLine.Trim
+                    m_AnalogUhrMittelpunktGroesse = r.ReadLine.Trim
+                    m_AnalogUhrSekundenzeigerLängeProzent = r.ReadLine.Trim
+                    m_AnalogUhrMinutenzeigerLängeProzent = r.ReadLine.Trim
+                    m_AnalogUhrStundenzeigerLängeProzent = r.ReadLine.Trim
+                ElseIf FN.Substring(FN.LastIndexOf(".") + 1).ToLower.Trim = "dtxt" Then
+                    m_DigitalSchriftFarbe = r.ReadLine.Trim
+                    m_DigitalHintergrundFarbe = r.ReadLine.Trim
+                    m_DigitalSchriftart = r.ReadLine.Trim
+                End If
+            Finally
+                r.Close()
+                objFs.Close()
+            End Try
         Else
             ' With no file, or a path that does not exist, all three groups come from the user
             ' settings, but the name is left Nothing.

@@ -57,7 +57,7 @@ Partial Public Class frmSetup
                 .DigitalUhrHindergrundFarbe = m_DigitalHintergrundFarbe
                 .DigitalUhrSchriftart = m_DigitalSchriftart
             End With
-            Dim NewName As String = InputBox("Geben Sie bitte einen Namen für das Design an.", "Namen angeben", "Neues Design", Me.Top + 25, Me.Left + 25)
+            Dim NewName As String = InputBox("Geben Sie bitte einen Namen für das Design an.", "Namen angeben", "Neues Design", Me.Left + 25, Me.Top + 25)
             ' These two names belong to the built-in entries of the style box. The comparison is
             ' exact and runs on the untrimmed input.
             If NewName = "Standard" Or NewName = "Benutzerdefiniert" Then
@@ -89,7 +89,7 @@ Partial Public Class frmSetup
             If NewName <> "" Then
                 objDesign.Name = NewName
                 objDesign.Save(pfad, True)
-                Me.cmbDigitalTextFarbenSytle.Items.Add(NewName)
+                If Not Me.cmbDigitalTextFarbenSytle.Items.Contains(NewName) Then Me.cmbDigitalTextFarbenSytle.Items.Add(NewName)
                 ' A ComboBox selects the item whose text matches, which raises
                 ' SelectedIndexChanged. That handler changes the fields only when the hidden list
                 ' holds this name, so otherwise the values just saved stay in place.
@@ -400,7 +400,7 @@ Partial Public Class frmSetup
                 .AnalogUhrStundenzeigerFarbe = m_AnalogStundenzeigerFarbe
                 .AnalogUhrSekundenzeigerFarbe = m_AnalogSekundenzeigerFarbe
             End With
-            Dim NewName As String = InputBox("Geben Sie bitte einen Namen für das Design an.", "Namen angeben", "Neues Design", Me.Top + 25, Me.Left + 25)
+            Dim NewName As String = InputBox("Geben Sie bitte einen Namen für das Design an.", "Namen angeben", "Neues Design", Me.Left + 25, Me.Top + 25)
             If NewName = "Standard" Or NewName = "Benutzerdefiniert" Then
                 MessageBox.Show("Diese Styles darf man nicht überschreiben!")
                 Exit Sub
@@ -421,7 +421,7 @@ Partial Public Class frmSetup
             If NewName <> "" Then
                 objDesign.Name = NewName
                 objDesign.Save(pfad, True)
-                Me.cmbAnalogFarbenStyle.Items.Add(NewName)
+                If Not Me.cmbAnalogFarbenStyle.Items.Contains(NewName) Then Me.cmbAnalogFarbenStyle.Items.Add(NewName)
                 Me.cmbAnalogFarbenStyle.Text = NewName
             End If
         Catch ArgEx As ArgumentException
@@ -452,7 +452,7 @@ Partial Public Class frmSetup
                 .AnalogUhrMinutenzeigerLängeProzent = Me.nudAnalogMinutenzeigerLänge.Value
                 .AnalogUhrStundenzeigerLängeProzent = Me.nudAnalogStundenzeigerLänge.Value
             End With
-            Dim NewName As String = InputBox("Geben Sie bitte einen Namen für das Design an.", "Namen angeben", "Neues Design", Me.Top + 25, Me.Left + 25)
+            Dim NewName As String = InputBox("Geben Sie bitte einen Namen für das Design an.", "Namen angeben", "Neues Design", Me.Left + 25, Me.Top + 25)
             If NewName = "Standard" Or NewName = "Benutzerdefiniert" Then
                 MessageBox.Show("Diese Styles darf man nicht überschreiben!")
                 Exit Sub
@@ -473,7 +473,7 @@ Partial Public Class frmSetup
             If NewName <> "" Then
                 objDesign.Name = NewName
                 objDesign.Save(pfad, True)
-                Me.cmbAnalogEinstellungenStyle.Items.Add(NewName)
+                If Not Me.cmbAnalogEinstellungenStyle.Items.Contains(NewName) Then Me.cmbAnalogEinstellungenStyle.Items.Add(NewName)
                 Me.cmbAnalogEinstellungenStyle.Text = NewName
             End If
         Catch ArgEx As ArgumentException

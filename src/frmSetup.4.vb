@@ -776,12 +776,15 @@ Partial Public Class frmSetup
         ' (.dsng) or digital text (.dtxt).
         Dim cmbStyle As ComboBox = cmbAnalogFarbenStyle
         Dim strStyleDatei As String = "AnalogUhr\{0}.dsc"
+        Dim lstStyles As ListView = HiddenN1
         If sender Is picboxAnalogEinstellungenLöscheStyle Then
             cmbStyle = cmbAnalogEinstellungenStyle
             strStyleDatei = "AnalogUhr\{0}.dsng"
+            lstStyles = HiddenN2
         ElseIf sender Is picboxDigitalTextLöscheStyle Then
             cmbStyle = cmbDigitalTextFarbenSytle
             strStyleDatei = "DigitalUhr\{0}.dtxt"
+            lstStyles = HiddenN3
         End If
         ' The two built-in entries have no file and cannot be deleted.
         If cmbStyle.Text = "Benutzerdefiniert" Or cmbStyle.Text = "Standard" Then
@@ -789,9 +792,16 @@ Partial Public Class frmSetup
         Else
             If MessageBox.Show("Möchten Sie das Style """ & cmbStyle.Text & """ löschen?", "Style löschen", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 Dim strStylePath As String
-                ' The path is built from the shown style name. A file is found only when its file
-                ' name equals the Name read from it; otherwise the "not found" branch runs.
+                ' The path kept in the hidden list wins, as the file name may differ from the Name
+                ' read from it. A style saved since the dialog opened is not listed there yet, so
+                ' its path is built from the shown style name.
                 strStylePath = Application.StartupPath & "\Designs\" & String.Format(strStyleDatei, cmbStyle.Text)
+                For Each tmpStyle As ListViewItem In lstStyles.Items
+                    If tmpStyle.Text = cmbStyle.Text Then
+                        strStylePath = tmpStyle.SubItems(1).Text.Trim
+                        Exit For
+                    End If
+                Next
                 If File.Exists(strStylePath) = True Then
                     Try
                         File.Delete(strStylePath)

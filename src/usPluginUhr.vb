@@ -215,8 +215,10 @@ Public Class usPluginUhr
                 ' The outer ellipse is inset 1 px so its edge stays inside the bitmap. The inner
                 ' one is inset by rahmendicke + 1, which leaves a ring rahmendicke px wide. Width
                 ' 240 and Rahmendicke 5 give a dial at (6, 6) sized 228 x 228.
-                g.FillEllipse(New SolidBrush(rahmenfarbe), 1, 1, sender.Width - 2, sender.Height - 2)
-                g.FillEllipse(New SolidBrush(ziffernblattfarbe), rahmendicke + 1, rahmendicke + 1, sender.Width - ((rahmendicke + 1) * 2), sender.Height - ((rahmendicke + 1) * 2))
+                Dim pinsel As New SolidBrush(rahmenfarbe)
+                g.FillEllipse(pinsel, 1, 1, sender.Width - 2, sender.Height - 2)
+                pinsel.Color = ziffernblattfarbe
+                g.FillEllipse(pinsel, rahmendicke + 1, rahmendicke + 1, sender.Width - ((rahmendicke + 1) * 2), sender.Height - ((rahmendicke + 1) * 2))
                 If stundenstriche Then
 
                     'Bild manipulieren
@@ -251,6 +253,8 @@ Public Class usPluginUhr
                         Strich.Dispose()
                     Next alpha
                 End If
+                pinsel.Dispose()
+                g.Dispose()
 
             Else
 
@@ -265,13 +269,17 @@ Public Class usPluginUhr
                 If File.Exists(hindergrundbild) Then
                     ' GetThumbnailImage scales the file to the box, so the image always covers
                     ' exactly the control's width and height whatever its own size.
-                    bmp = Image.FromFile(Path.GetFullPath(hindergrundbild)).GetThumbnailImage(sender.Width, sender.Height, Nothing, IntPtr.Zero)
+                    Dim bild As Image = Image.FromFile(Path.GetFullPath(hindergrundbild))
+                    bmp = bild.GetThumbnailImage(sender.Width, sender.Height, Nothing, IntPtr.Zero)
+                    bild.Dispose()
                 Else
                     ' A missing file falls back to the same generated face as "none".
                     bmp = New Bitmap(CInt(sender.Width), CInt(sender.Height))
                     Dim g As Graphics = Graphics.FromImage(bmp)
-                    g.FillEllipse(New SolidBrush(rahmenfarbe), 1, 1, sender.Width - 2, sender.Height - 2)
-                    g.FillEllipse(New SolidBrush(ziffernblattfarbe), rahmendicke + 1, rahmendicke + 1, sender.Width - ((rahmendicke + 1) * 2), sender.Height - ((rahmendicke + 1) * 2))
+                    Dim pinsel As New SolidBrush(rahmenfarbe)
+                    g.FillEllipse(pinsel, 1, 1, sender.Width - 2, sender.Height - 2)
+                    pinsel.Color = ziffernblattfarbe
+                    g.FillEllipse(pinsel, rahmendicke + 1, rahmendicke + 1, sender.Width - ((rahmendicke + 1) * 2), sender.Height - ((rahmendicke + 1) * 2))
 
                     If stundenstriche Then
 
@@ -303,10 +311,14 @@ Public Class usPluginUhr
                         Next alpha
 
                     End If
+                    pinsel.Dispose()
+                    g.Dispose()
                 End If
             End If
         End If
 
+        ' The face replaced after a reload is released once the new one is built.
+        If sender.BackgroundImage IsNot bmp And sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         sender.BackgroundImage = bmp
 
 
@@ -343,7 +355,8 @@ Public Class usPluginUhr
             stringbreite = ((sender.Width - stringlaenge.Width) / 2) + 5
             stringstring_hoehe = (sender.Height - stringlaenge.Height) / 2 + sender.Height / 14
 
-            e.Graphics.DrawString(tag, font, Brushes.Black, stringbreite, stringstring_hoehe)
+            e.Graphics.DrawString(tag, font, mypen, stringbreite, stringstring_hoehe)
+            mypen.Dispose()
         End If
 
         ' Shadows are drawn before the hands and shifted 2 px right and down. They are black at
@@ -368,11 +381,16 @@ Public Class usPluginUhr
 
         ' The dot is centred with radius mittelpunktgroesse. Width 240 and size 4 give an 8 x 8
         ' circle at (116, 116).
-        e.Graphics.FillEllipse(New SolidBrush(mitellpunktfarbe), sender.Width / 2 - mittelpunktgroesse, sender.Height / 2 - mittelpunktgroesse, (mittelpunktgroesse * 2), (mittelpunktgroesse * 2))
+        Dim brushMittelpunkt As New SolidBrush(mitellpunktfarbe)
+        e.Graphics.FillEllipse(brushMittelpunkt, sender.Width / 2 - mittelpunktgroesse, sender.Height / 2 - mittelpunktgroesse, (mittelpunktgroesse * 2), (mittelpunktgroesse * 2))
 
         penSekundenZeigerfarbe.Dispose()
         penMinutenZeigerFarbe.Dispose()
         penStundenzeigerFarbe.Dispose()
+        SchattenpenSekundenZeigerfarbe.Dispose()
+        SchattenpenMinutenZeigerfarbe.Dispose()
+        SchattenpenStundenZeigerfarbe.Dispose()
+        brushMittelpunkt.Dispose()
 
     End Sub
 

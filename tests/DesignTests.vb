@@ -34,6 +34,12 @@ Public Class DesignTests
         Assert.Equal(84, grössen.AnalogUhrMinutenzeigerLängeProzent)
         Assert.Equal(20.0F, text.DigitalUhrSchriftart.Size)
         Assert.Equal(Color.Black.ToArgb, text.DigitalUhrSchriftFarbe.ToArgb)
+        ' A file shorter than its group fails to load, and is not left open: it can be saved anew.
+        Dim kurz As String = Path.Combine(ordner, "Kurz.dsc")
+        File.WriteAllLines(kurz, {"Kurz", "-65536"})
+        Assert.Throws(Of NullReferenceException)(Function() New clsDesignEnginge(kurz))
+        farben.Save(kurz, True)
+        Assert.Equal("Probe", New clsDesignEnginge(kurz).Name)
         Directory.Delete(ordner, True)
     End Sub
 

@@ -315,10 +315,10 @@ Public Class usPluginUhr
                     g.Dispose()
                 End If
             End If
+            ' The face replaced after a reload is released once the new one is built.
+            If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         End If
 
-        ' The face replaced after a reload is released once the new one is built.
-        If sender.BackgroundImage IsNot bmp And sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         sender.BackgroundImage = bmp
 
 

@@ -151,7 +151,7 @@ Partial Public Class frmSetup
                 Dim designdatei As String = ""
                 ' Each hidden list entry holds the style name in Text and the design file path in
                 ' SubItems(1). The first entry with a matching name wins.
-                For Each item In Me.HiddenN3.Items
+                For Each item In Me.lstDigitalTextStyles.Items
                     If item.Text = Me.cmbDigitalTextFarbenSytle.Text Then
                         gefunden = True
                         designdatei = item.SubItems(1).Text.Trim
@@ -531,9 +531,9 @@ Partial Public Class frmSetup
                 Dim item As ListViewItem
                 Dim gefunden As Boolean = False
                 Dim designdatei As String = ""
-                ' Analog colour styles are looked up in HiddenN1, while digital text styles use
-                ' HiddenN3.
-                For Each item In Me.HiddenN1.Items
+                ' Analog colour styles are looked up in lstAnalogFarbenStyles, while digital text
+                ' styles use lstDigitalTextStyles.
+                For Each item In Me.lstAnalogFarbenStyles.Items
                     If item.Text = Me.cmbAnalogFarbenStyle.Text Then
                         gefunden = True
                         designdatei = item.SubItems(1).Text.Trim

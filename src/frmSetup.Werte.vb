@@ -5,18 +5,20 @@ Partial Public Class frmSetup
 
 #Region "Private Forms Var"
     ''' <summary>
-    ''' Each list maps a style name in Text to its file path in SubItems(1). HiddenN1 holds the .dsc
-    ''' files, HiddenN2 the .dsng files and HiddenN3 the .dtxt files.
+    ''' Each list maps a style name in Text to its file path in SubItems(1). lstAnalogFarbenStyles
+    ''' holds the .dsc files, lstAnalogEinstellungenStyles the .dsng files and lstDigitalTextStyles
+    ''' the .dtxt files.
     ''' </summary>
-    Private WithEvents HiddenN1 As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
-    Private WithEvents HiddenN2 As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
-    Private WithEvents HiddenN3 As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
+    Private WithEvents lstAnalogFarbenStyles As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
+    Private WithEvents lstAnalogEinstellungenStyles As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
+    Private WithEvents lstDigitalTextStyles As System.Windows.Forms.ListView = New System.Windows.Forms.ListView
 #End Region
 
     ''' <summary>
     ''' Fills the hand sizes from the chosen style. "Standard" uses fixed values, and any other name
-    ''' is looked up in HiddenN2. A name with no entry, such as "Benutzerdefiniert", changes
-    ''' nothing. Each Value assignment raises ValueChanged, which clears that field's image.
+    ''' is looked up in lstAnalogEinstellungenStyles. A name with no entry, such as
+    ''' "Benutzerdefiniert", changes nothing. Each Value assignment raises ValueChanged, which clears
+    ''' that field's image.
     ''' </summary>
     Private Sub cmbAnalogEinstellungenStyle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAnalogEinstellungenStyle.SelectedIndexChanged
         Select Case cmbAnalogEinstellungenStyle.Text
@@ -37,7 +39,7 @@ Partial Public Class frmSetup
                 Dim blnFoundStyle As Boolean = False
                 Dim strGefundeneStylePfad As String = ""
 
-                For Each tmpStyle In HiddenN2.Items
+                For Each tmpStyle In lstAnalogEinstellungenStyles.Items
                     ' With duplicate names the first matching entry wins.
                     If tmpStyle.Text = cmbAnalogEinstellungenStyle.Text Then
                         blnFoundStyle = True
@@ -113,10 +115,10 @@ Partial Public Class frmSetup
 
 
     Private Sub DigitalUhrWerte_Intialsieren()
-        ' The combo and HiddenN3 are cleared together because they must stay in step. "Standard"
-        ' and "Benutzerdefiniert" always come first, ahead of the file styles.
+        ' The combo and lstDigitalTextStyles are cleared together because they must stay in step.
+        ' "Standard" and "Benutzerdefiniert" always come first, ahead of the file styles.
         cmbDigitalTextFarbenSytle.Items.Clear()
-        HiddenN3.Items.Clear()
+        lstDigitalTextStyles.Items.Clear()
         cmbDigitalTextFarbenSytle.Items.Add("Standard")
         cmbDigitalTextFarbenSytle.Items.Add("Benutzerdefiniert")
         'Seachr for Storedto Enviorement
@@ -127,7 +129,7 @@ Partial Public Class frmSetup
                 Try
                     Dim xStyleAreaset As New clsDesignEnginge(strDigitalFile)
                     cmbDigitalTextFarbenSytle.Items.Add(xStyleAreaset.Name)
-                    Dim tmpitem As ListViewItem = HiddenN3.Items.Add(xStyleAreaset.Name)
+                    Dim tmpitem As ListViewItem = lstDigitalTextStyles.Items.Add(xStyleAreaset.Name)
                     tmpitem.SubItems.Add(strDigitalFile)
                     tmpitem = Nothing
                 Catch
@@ -445,11 +447,11 @@ Partial Public Class frmSetup
     ''' a delete, without duplicating entries.
     ''' </summary>
     Private Sub AnalogUhrWerte_Intialsieren()
-        HiddenN1.Items.Clear()
+        lstAnalogFarbenStyles.Items.Clear()
         cmbAnalogEinstellungenStyle.Items.Clear()
         cmbAnalogEinstellungenStyle.Items.Add("Standard")
         cmbAnalogEinstellungenStyle.Items.Add("Benutzerdefiniert")
-        HiddenN2.Items.Clear()
+        lstAnalogEinstellungenStyles.Items.Clear()
         cmbAnalogFarbenStyle.Items.Clear()
         cmbAnalogFarbenStyle.Items.Add("Standard")
         cmbAnalogFarbenStyle.Items.Add("Benutzerdefiniert")
@@ -463,7 +465,7 @@ Partial Public Class frmSetup
                 Try
                     Dim xStyleAreaset As New clsDesignEnginge(strAnalogFile)
                     cmbAnalogEinstellungenStyle.Items.Add(xStyleAreaset.Name)
-                    Dim tmpitem As ListViewItem = HiddenN2.Items.Add(xStyleAreaset.Name)
+                    Dim tmpitem As ListViewItem = lstAnalogEinstellungenStyles.Items.Add(xStyleAreaset.Name)
                     tmpitem.SubItems.Add(strAnalogFile)
                     tmpitem = Nothing
                 Catch
@@ -481,7 +483,7 @@ Partial Public Class frmSetup
                 Try
                     Dim xStyleAreaset As New clsDesignEnginge(strAnalogFile)
                     cmbAnalogFarbenStyle.Items.Add(xStyleAreaset.Name)
-                    Dim tmpitem As ListViewItem = HiddenN1.Items.Add(xStyleAreaset.Name)
+                    Dim tmpitem As ListViewItem = lstAnalogFarbenStyles.Items.Add(xStyleAreaset.Name)
                     tmpitem.SubItems.Add(strAnalogFile)
                     tmpitem = Nothing
                 Catch
@@ -698,7 +700,7 @@ Partial Public Class frmSetup
     ''' <summary>
     ''' Focusing any size field marks the style as custom. If that selects the "Benutzerdefiniert"
     ''' entry, SelectedIndexChanged runs. Unless a style file carries that name, it finds nothing in
-    ''' HiddenN2 and leaves the current values untouched.
+    ''' lstAnalogEinstellungenStyles and leaves the current values untouched.
     ''' </summary>
     Private Sub nudAnalogStundenzeigerDicke_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudAnalogStundenzeigerDicke.Enter
         cmbAnalogEinstellungenStyle.Text = "Benutzerdefiniert"
@@ -776,15 +778,15 @@ Partial Public Class frmSetup
         ' (.dsng) or digital text (.dtxt).
         Dim cmbStyle As ComboBox = cmbAnalogFarbenStyle
         Dim strStyleDatei As String = "AnalogUhr\{0}.dsc"
-        Dim lstStyles As ListView = HiddenN1
+        Dim lstStyles As ListView = lstAnalogFarbenStyles
         If sender Is picboxAnalogEinstellungenLöscheStyle Then
             cmbStyle = cmbAnalogEinstellungenStyle
             strStyleDatei = "AnalogUhr\{0}.dsng"
-            lstStyles = HiddenN2
+            lstStyles = lstAnalogEinstellungenStyles
         ElseIf sender Is picboxDigitalTextLöscheStyle Then
             cmbStyle = cmbDigitalTextFarbenSytle
             strStyleDatei = "DigitalUhr\{0}.dtxt"
-            lstStyles = HiddenN3
+            lstStyles = lstDigitalTextStyles
         End If
         ' The two built-in entries have no file and cannot be deleted.
         If cmbStyle.Text = "Benutzerdefiniert" Or cmbStyle.Text = "Standard" Then

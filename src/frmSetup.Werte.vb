@@ -52,18 +52,18 @@ Partial Public Class frmSetup
                 If blnFoundStyle = True Then
                     ' Built outside a Try, so a style file that fails to load raises an exception
                     ' here, while the init loops skip such files.
-                    Dim xStyleAreaset As New clsDesignEnginge(strGefundeneStylePfad)
+                    Dim objDesign As New clsDesignEnginge(strGefundeneStylePfad)
                     ' NumericUpDown.Value throws ArgumentOutOfRangeException when a style value
                     ' lies outside the control's Minimum and Maximum. Fields set before the
                     ' throwing one keep their new values.
-                    nudAnalogSekundenzeigerLänge.Value = xStyleAreaset.AnalogUhrSekundenzeigerLängeProzent
-                    nudAnalogRahmenDicke.Value = xStyleAreaset.AnalogUhrRahmenDicke
-                    nudAnalogSekundenzeigerDicke.Value = xStyleAreaset.AnalogUhrSekundenzeigerDicke
-                    nudAnalogStundenzeigerDicke.Value = xStyleAreaset.AnalogUhrStundenzeigerDicke
-                    nudAnalogMinutenzeigerDicke.Value = xStyleAreaset.AnalogUhrMinutenzeigerDicke
-                    nudAnalogMittelpunktGröße.Value = xStyleAreaset.AnalogUhrMittelpunktGroesse
-                    nudAnalogMinutenzeigerLänge.Value = xStyleAreaset.AnalogUhrMinutenzeigerLängeProzent
-                    nudAnalogStundenzeigerLänge.Value = xStyleAreaset.AnalogUhrStundenzeigerLängeProzent
+                    nudAnalogSekundenzeigerLänge.Value = objDesign.AnalogUhrSekundenzeigerLängeProzent
+                    nudAnalogRahmenDicke.Value = objDesign.AnalogUhrRahmenDicke
+                    nudAnalogSekundenzeigerDicke.Value = objDesign.AnalogUhrSekundenzeigerDicke
+                    nudAnalogStundenzeigerDicke.Value = objDesign.AnalogUhrStundenzeigerDicke
+                    nudAnalogMinutenzeigerDicke.Value = objDesign.AnalogUhrMinutenzeigerDicke
+                    nudAnalogMittelpunktGröße.Value = objDesign.AnalogUhrMittelpunktGroesse
+                    nudAnalogMinutenzeigerLänge.Value = objDesign.AnalogUhrMinutenzeigerLängeProzent
+                    nudAnalogStundenzeigerLänge.Value = objDesign.AnalogUhrStundenzeigerLängeProzent
                 End If
         End Select
     End Sub
@@ -123,13 +123,13 @@ Partial Public Class frmSetup
         cmbDigitalTextFarbenSytle.Items.Add("Benutzerdefiniert")
         'Seachr for Storedto Enviorement
         If Directory.Exists(Application.StartupPath & "\Designs\DigitalUhr\") = True Then  'Search for digital uhr first
-            Dim strDiditalFiles() As String = Directory.GetFiles(Application.StartupPath & "\Designs\DigitalUhr\", "*.dtxt")
-            For Each strDigitalFile As String In strDiditalFiles
+            Dim strDigitalFiles() As String = Directory.GetFiles(Application.StartupPath & "\Designs\DigitalUhr\", "*.dtxt")
+            For Each strDigitalFile As String In strDigitalFiles
                 ' A file that fails to load is skipped without notice, and the rest still load.
                 Try
-                    Dim xStyleAreaset As New clsDesignEnginge(strDigitalFile)
-                    cmbDigitalTextFarbenSytle.Items.Add(xStyleAreaset.Name)
-                    Dim tmpitem As ListViewItem = lstDigitalTextStyles.Items.Add(xStyleAreaset.Name)
+                    Dim objDesign As New clsDesignEnginge(strDigitalFile)
+                    cmbDigitalTextFarbenSytle.Items.Add(objDesign.Name)
+                    Dim tmpitem As ListViewItem = lstDigitalTextStyles.Items.Add(objDesign.Name)
                     tmpitem.SubItems.Add(strDigitalFile)
                     tmpitem = Nothing
                 Catch
@@ -463,9 +463,9 @@ Partial Public Class frmSetup
             For Each strAnalogFile As String In strAnalogFiles
                 'Prüft jede Datei in Directory
                 Try
-                    Dim xStyleAreaset As New clsDesignEnginge(strAnalogFile)
-                    cmbAnalogEinstellungenStyle.Items.Add(xStyleAreaset.Name)
-                    Dim tmpitem As ListViewItem = lstAnalogEinstellungenStyles.Items.Add(xStyleAreaset.Name)
+                    Dim objDesign As New clsDesignEnginge(strAnalogFile)
+                    cmbAnalogEinstellungenStyle.Items.Add(objDesign.Name)
+                    Dim tmpitem As ListViewItem = lstAnalogEinstellungenStyles.Items.Add(objDesign.Name)
                     tmpitem.SubItems.Add(strAnalogFile)
                     tmpitem = Nothing
                 Catch
@@ -481,9 +481,9 @@ Partial Public Class frmSetup
             For Each strAnalogFile As String In strAnalogFiles
                 'Prüft jede Datei in Directory
                 Try
-                    Dim xStyleAreaset As New clsDesignEnginge(strAnalogFile)
-                    cmbAnalogFarbenStyle.Items.Add(xStyleAreaset.Name)
-                    Dim tmpitem As ListViewItem = lstAnalogFarbenStyles.Items.Add(xStyleAreaset.Name)
+                    Dim objDesign As New clsDesignEnginge(strAnalogFile)
+                    cmbAnalogFarbenStyle.Items.Add(objDesign.Name)
+                    Dim tmpitem As ListViewItem = lstAnalogFarbenStyles.Items.Add(objDesign.Name)
                     tmpitem.SubItems.Add(strAnalogFile)
                     tmpitem = Nothing
                 Catch

@@ -112,32 +112,7 @@ Public Class usPluginUhr
 
     Private Sub picboxAnalogUhr_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picboxAnalogUhr.Paint
 
-        Dim zeigerschatten As Boolean = m_zeigerschatten
-        Dim SekundenZeiger As Boolean = m_SekundenZeiger
-        Dim rahmenfarbe As Color = m_RahmenFarbe
-        Dim ziffernblattfarbe As Color = m_ZiffernblattFarbe
-        Dim mitellpunktfarbe As Color = m_MittelpunktFarbe
-        Dim rahmendicke As Long = m_RahmenDicke
-        Dim mittelpunktgroesse As Long = m_MittelpunktGroesse
-
-        Dim sekundenzeigerlaengeProzent As Double = m_SekundenzeigerLängeProzent
-        Dim sekundenzeigerfarbe As Color = m_SekundenzeigerFarbe
-        Dim sekundenzeigerdicke As Long = m_SekundenzeigerDicke
-
-        Dim minutenzeigerlaengeProzent As Double = m_MinutenzeigerLängeProzent
-        Dim minutenzeigerfarbe As Color = m_MinutenzeigerFarbe
-        Dim minutenzeigerdicke As Long = m_MinutenzeigerDicke
-
-        Dim stundenzeigerlaengeProzent As Double = m_StundenzeigerLängeProzent
-        Dim stundenzeigerfarbe As Color = m_StundenzeigerFarbe
-        Dim stundenzeigerdicke As Long = m_StundenzeigerDicke
-
         Dim hindergrundbild As String = m_Hindergrundbild
-        Dim absoluterpfad As Boolean = m_HindergrundbildAbsoluterPfad
-
-        Dim stundenstriche As Boolean = m_Stundenstriche
-        Dim datuminclock As Boolean = m_DatumInClock
-
 
         Dim today As DateTime = DateTime.Now
         Dim Sekunden As Double = today.Second
@@ -145,41 +120,40 @@ Public Class usPluginUhr
         ' and Stunden is about 10.508.
         Dim Minuten As Double = today.Minute + Sekunden / 60.0
         Dim Stunden As Double = today.Hour + Minuten / 60.0
-        Dim Textdrehung As String = "0"
 
 
         ' Angles are in clock units turned back a quarter. At second 0, (0-15)*PI/30 = -PI/2, so
         ' cos is 0 and sin is -1, and the tip points straight up because screen y grows downward.
         ' The length percent is of the radius: width 240 and 90 percent give 240*90/200 = 108 px,
         ' so at second 15 the tip sits at (228, 120).
-        Dim sno As Double = sender.Width / 2 + Math.Cos((Sekunden - 15) * Math.PI / 30) * sender.Width * sekundenzeigerlaengeProzent / 200
-        Dim sso As Double = sender.Width / 2 + Math.Sin((Sekunden - 15) * Math.PI / 30) * sender.Width * sekundenzeigerlaengeProzent / 200
+        Dim sekundenX As Double = sender.Width / 2 + Math.Cos((Sekunden - 15) * Math.PI / 30) * sender.Width * m_SekundenzeigerLängeProzent / 200
+        Dim sekundenY As Double = sender.Width / 2 + Math.Sin((Sekunden - 15) * Math.PI / 30) * sender.Width * m_SekundenzeigerLängeProzent / 200
 
-        Dim penSekundenZeigerfarbe As New Pen(sekundenzeigerfarbe)
+        Dim penSekundenZeigerfarbe As New Pen(m_SekundenzeigerFarbe)
 
-        Dim mno As Double = sender.Width / 2 + Math.Cos((Minuten - 15) * Math.PI / 30) * sender.Width * minutenzeigerlaengeProzent / 200
-        Dim mso As Double = sender.Width / 2 + Math.Sin((Minuten - 15) * Math.PI / 30) * sender.Width * minutenzeigerlaengeProzent / 200
-        Dim penMinutenZeigerFarbe As New Pen(minutenzeigerfarbe)
+        Dim minutenX As Double = sender.Width / 2 + Math.Cos((Minuten - 15) * Math.PI / 30) * sender.Width * m_MinutenzeigerLängeProzent / 200
+        Dim minutenY As Double = sender.Width / 2 + Math.Sin((Minuten - 15) * Math.PI / 30) * sender.Width * m_MinutenzeigerLängeProzent / 200
+        Dim penMinutenZeigerFarbe As New Pen(m_MinutenzeigerFarbe)
 
         ' One turn is twelve hours (PI/6 per hour), so 24-hour values wrap by themselves. Stunden
         ' 15 gives (15-3)*PI/6 = 2*PI, the same point as 3 o'clock.
-        Dim hno As Double = sender.Width / 2 + Math.Cos((Stunden - 3) * Math.PI / 6) * sender.Width * stundenzeigerlaengeProzent / 200
-        Dim hso As Double = sender.Width / 2 + Math.Sin((Stunden - 3) * Math.PI / 6) * sender.Width * stundenzeigerlaengeProzent / 200
-        Dim penStundenzeigerFarbe As New Pen(stundenzeigerfarbe)
+        Dim stundenX As Double = sender.Width / 2 + Math.Cos((Stunden - 3) * Math.PI / 6) * sender.Width * m_StundenzeigerLängeProzent / 200
+        Dim stundenY As Double = sender.Width / 2 + Math.Sin((Stunden - 3) * Math.PI / 6) * sender.Width * m_StundenzeigerLängeProzent / 200
+        Dim penStundenzeigerFarbe As New Pen(m_StundenzeigerFarbe)
 
         Dim SchattenpenSekundenZeigerfarbe As New Pen(Color.FromArgb(90, 0, 0, 0))
         Dim SchattenpenMinutenZeigerfarbe As New Pen(Color.FromArgb(90, 0, 0, 0))
         Dim SchattenpenStundenZeigerfarbe As New Pen(Color.FromArgb(90, 0, 0, 0))
 
 
-        penSekundenZeigerfarbe.Width = sekundenzeigerdicke
-        penMinutenZeigerFarbe.Width = minutenzeigerdicke
-        penStundenzeigerFarbe.Width = stundenzeigerdicke
+        penSekundenZeigerfarbe.Width = m_SekundenzeigerDicke
+        penMinutenZeigerFarbe.Width = m_MinutenzeigerDicke
+        penStundenzeigerFarbe.Width = m_StundenzeigerDicke
 
 
-        SchattenpenSekundenZeigerfarbe.Width = sekundenzeigerdicke - 1
-        SchattenpenMinutenZeigerfarbe.Width = minutenzeigerdicke - 1
-        SchattenpenStundenZeigerfarbe.Width = stundenzeigerdicke - 1
+        SchattenpenSekundenZeigerfarbe.Width = m_SekundenzeigerDicke - 1
+        SchattenpenMinutenZeigerfarbe.Width = m_MinutenzeigerDicke - 1
+        SchattenpenStundenZeigerfarbe.Width = m_StundenzeigerDicke - 1
 
         penSekundenZeigerfarbe.StartCap = LineCap.Round
         penSekundenZeigerfarbe.EndCap = LineCap.Round
@@ -213,45 +187,45 @@ Public Class usPluginUhr
 
 
                 ' The outer ellipse is inset 1 px so its edge stays inside the bitmap. The inner
-                ' one is inset by rahmendicke + 1, which leaves a ring rahmendicke px wide. Width
-                ' 240 and Rahmendicke 5 give a dial at (6, 6) sized 228 x 228.
-                Dim pinsel As New SolidBrush(rahmenfarbe)
+                ' one is inset by m_RahmenDicke + 1, which leaves a ring m_RahmenDicke px wide. Width
+                ' 240 and frame thickness 5 give a dial at (6, 6) sized 228 x 228.
+                Dim pinsel As New SolidBrush(m_RahmenFarbe)
                 g.FillEllipse(pinsel, 1, 1, sender.Width - 2, sender.Height - 2)
-                pinsel.Color = ziffernblattfarbe
-                g.FillEllipse(pinsel, rahmendicke + 1, rahmendicke + 1, sender.Width - ((rahmendicke + 1) * 2), sender.Height - ((rahmendicke + 1) * 2))
-                If stundenstriche Then
+                pinsel.Color = m_ZiffernblattFarbe
+                g.FillEllipse(pinsel, m_RahmenDicke + 1, m_RahmenDicke + 1, sender.Width - ((m_RahmenDicke + 1) * 2), sender.Height - ((m_RahmenDicke + 1) * 2))
+                If m_Stundenstriche Then
 
                     'Bild manipulieren
                     'Stunden Die dicken striche
-                    For alpha As Long = 0 To 12 Step 3
+                    For stunde As Long = 0 To 12 Step 3
 
-                        ' Step 3 runs alpha through 0, 3, 6, 9, 12, and 12 lands on the same spot
+                        ' Step 3 runs stunde through 0, 3, 6, 9, 12, and 12 lands on the same spot
                         ' as 0. The thick marks run from 98 to 80 percent of the radius; for width
                         ' 240 that is 117.6 px to 96 px from the centre.
-                        Dim hno1 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                        Dim hso1 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                        Dim hno2 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 80 / 200
-                        Dim hso2 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 80 / 200
+                        Dim aussenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                        Dim aussenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                        Dim innenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 80 / 200
+                        Dim innenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 80 / 200
                         Dim Strich As New Pen(Color.Black)
                         Strich.Width = 4
                         Strich.EndCap = LineCap.Round
-                        g.DrawLine(Strich, CLng(hno1), CLng(hso1), CLng(hno2), CLng(hso2))
+                        g.DrawLine(Strich, CLng(aussenX), CLng(aussenY), CLng(innenX), CLng(innenY))
                         Strich.Dispose()
-                    Next alpha
-                    For alpha As Long = 0 To 12 Step 1
+                    Next stunde
+                    For stunde As Long = 0 To 12 Step 1
 
                         ' Every hour gets a thin mark from 98 to 85 percent of the radius. At the
                         ' quarter positions it lies inside the thick mark drawn by the loop above.
-                        Dim hno1 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                        Dim hso1 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                        Dim hno2 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 85 / 200
-                        Dim hso2 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 85 / 200
+                        Dim aussenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                        Dim aussenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                        Dim innenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 85 / 200
+                        Dim innenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 85 / 200
                         Dim Strich As New Pen(Color.Black)
                         Strich.Width = 2
                         Strich.EndCap = LineCap.Round
-                        g.DrawLine(Strich, CLng(hno1), CLng(hso1), CLng(hno2), CLng(hso2))
+                        g.DrawLine(Strich, CLng(aussenX), CLng(aussenY), CLng(innenX), CLng(innenY))
                         Strich.Dispose()
-                    Next alpha
+                    Next stunde
                 End If
                 pinsel.Dispose()
                 g.Dispose()
@@ -259,7 +233,7 @@ Public Class usPluginUhr
             Else
 
                 'Bild manipulieren
-                If Not absoluterpfad Then
+                If Not m_HindergrundbildAbsoluterPfad Then
                     ' A relative path is resolved against the program folder. The default written
                     ' by AnalogUhrLaden is already absolute, which fits the True default of
                     ' m_HindergrundbildAbsoluterPfad.
@@ -276,39 +250,39 @@ Public Class usPluginUhr
                     ' A missing file falls back to the same generated face as "none".
                     bmp = New Bitmap(CInt(sender.Width), CInt(sender.Height))
                     Dim g As Graphics = Graphics.FromImage(bmp)
-                    Dim pinsel As New SolidBrush(rahmenfarbe)
+                    Dim pinsel As New SolidBrush(m_RahmenFarbe)
                     g.FillEllipse(pinsel, 1, 1, sender.Width - 2, sender.Height - 2)
-                    pinsel.Color = ziffernblattfarbe
-                    g.FillEllipse(pinsel, rahmendicke + 1, rahmendicke + 1, sender.Width - ((rahmendicke + 1) * 2), sender.Height - ((rahmendicke + 1) * 2))
+                    pinsel.Color = m_ZiffernblattFarbe
+                    g.FillEllipse(pinsel, m_RahmenDicke + 1, m_RahmenDicke + 1, sender.Width - ((m_RahmenDicke + 1) * 2), sender.Height - ((m_RahmenDicke + 1) * 2))
 
-                    If stundenstriche Then
+                    If m_Stundenstriche Then
 
                         ' These marks repeat the ones in the "none" branch, so both faces only
                         ' stay alike if a change is made in both places.
-                        For alpha As Long = 0 To 12 Step 3
+                        For stunde As Long = 0 To 12 Step 3
 
-                            Dim hno1 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                            Dim hso1 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                            Dim hno2 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 80 / 200
-                            Dim hso2 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 80 / 200
+                            Dim aussenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                            Dim aussenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                            Dim innenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 80 / 200
+                            Dim innenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 80 / 200
                             Dim Strich As New Pen(Color.Black)
                             Strich.Width = 4
                             Strich.EndCap = LineCap.Round
-                            g.DrawLine(Strich, CLng(hno1), CLng(hso1), CLng(hno2), CLng(hso2))
+                            g.DrawLine(Strich, CLng(aussenX), CLng(aussenY), CLng(innenX), CLng(innenY))
                             Strich.Dispose()
-                        Next alpha
-                        For alpha As Long = 0 To 12 Step 1
+                        Next stunde
+                        For stunde As Long = 0 To 12 Step 1
 
-                            Dim hno1 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                            Dim hso1 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 98 / 200
-                            Dim hno2 As Double = sender.Width / 2 + Math.Cos((alpha - 3) * Math.PI / 6) * sender.Width * 85 / 200
-                            Dim hso2 As Double = sender.Width / 2 + Math.Sin((alpha - 3) * Math.PI / 6) * sender.Width * 85 / 200
+                            Dim aussenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                            Dim aussenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 98 / 200
+                            Dim innenX As Double = sender.Width / 2 + Math.Cos((stunde - 3) * Math.PI / 6) * sender.Width * 85 / 200
+                            Dim innenY As Double = sender.Width / 2 + Math.Sin((stunde - 3) * Math.PI / 6) * sender.Width * 85 / 200
                             Dim Strich As New Pen(Color.Black)
                             Strich.Width = 2
                             Strich.EndCap = LineCap.Round
-                            g.DrawLine(Strich, CLng(hno1), CLng(hso1), CLng(hno2), CLng(hso2))
+                            g.DrawLine(Strich, CLng(aussenX), CLng(aussenY), CLng(innenX), CLng(innenY))
                             Strich.Dispose()
-                        Next alpha
+                        Next stunde
 
                     End If
                     pinsel.Dispose()
@@ -324,65 +298,64 @@ Public Class usPluginUhr
 
         ' Layers are drawn in order: date text, then shadows, then hands, then the centre dot.
         ' Each layer covers the earlier ones, and the dot hides the point where the hands meet.
-        If datuminclock Then
+        If m_DatumInClock Then
 
 
-            Dim tagedernwoche As String() = {"Sonntag", "Montag", "Dienstag", "Mittwoch", "Donnerstag", "Freitag", "Samstag"}
+            Dim tagederwoche As String() = {"Sonntag", "Montag", "Dienstag", "Mittwoch", "Donnerstag", "Freitag", "Samstag"}
             Dim datum As String = today.ToShortDateString
             ' DayOfWeek counts from Sunday = 0, which is why the array starts with Sonntag.
-            Dim tag As String = tagedernwoche(today.DayOfWeek)
-            Dim font As Font = m_AnalogUhrSchriftart
-            Dim stringlaenge As System.Drawing.SizeF = e.Graphics.MeasureString(datum, font)
-            Dim stringbreite As Long
+            Dim tag As String = tagederwoche(today.DayOfWeek)
+            Dim stringgroesse As System.Drawing.SizeF = e.Graphics.MeasureString(datum, m_AnalogUhrSchriftart)
+            Dim stringlinks As Long
 
             ' The result goes into a Long, so the centred x is rounded. Text 100 px wide in a 240
             ' px box gives (240-100)/2 + 5 = 75.
-            stringbreite = ((sender.Width - stringlaenge.Width) / 2) + 5
+            stringlinks = ((sender.Width - stringgroesse.Width) / 2) + 5
 
 
             ' The date sits below the centre by a fifth of the height. The weekday uses Height/14
             ' instead, so it lands above the date; for height 240 the offsets are 48 px and about
             ' 17 px.
-            Dim stringstring_hoehe As Long = (sender.Height - stringlaenge.Height) / 2 + sender.height / 5
-            Dim mypen As SolidBrush = New SolidBrush(Color.Black)
+            Dim stringoben As Long = (sender.Height - stringgroesse.Height) / 2 + sender.height / 5
+            Dim brushDatum As SolidBrush = New SolidBrush(Color.Black)
 
-            mypen.Color = m_AnalogUhrSchrifarbe
+            brushDatum.Color = m_AnalogUhrSchrifarbe
 
-            e.Graphics.DrawString(datum, font, mypen, stringbreite, stringstring_hoehe)
+            e.Graphics.DrawString(datum, m_AnalogUhrSchriftart, brushDatum, stringlinks, stringoben)
 
 
-            stringlaenge = e.Graphics.MeasureString(tag, font)
-            stringbreite = ((sender.Width - stringlaenge.Width) / 2) + 5
-            stringstring_hoehe = (sender.Height - stringlaenge.Height) / 2 + sender.Height / 14
+            stringgroesse = e.Graphics.MeasureString(tag, m_AnalogUhrSchriftart)
+            stringlinks = ((sender.Width - stringgroesse.Width) / 2) + 5
+            stringoben = (sender.Height - stringgroesse.Height) / 2 + sender.Height / 14
 
-            e.Graphics.DrawString(tag, font, mypen, stringbreite, stringstring_hoehe)
-            mypen.Dispose()
+            e.Graphics.DrawString(tag, m_AnalogUhrSchriftart, brushDatum, stringlinks, stringoben)
+            brushDatum.Dispose()
         End If
 
         ' Shadows are drawn before the hands and shifted 2 px right and down. They are black at
         ' alpha 90 and one pixel thinner than their hands, so each hand covers its shadow except
         ' along the lower right edge.
-        If zeigerschatten Then
-            If SekundenZeiger Then
-                e.Graphics.DrawLine(SchattenpenSekundenZeigerfarbe, CLng(sender.Width / 2) + 2, CLng(sender.height / 2) + 2, CLng(sno) + 2, CLng(sso) + 2)
+        If m_zeigerschatten Then
+            If m_SekundenZeiger Then
+                e.Graphics.DrawLine(SchattenpenSekundenZeigerfarbe, CLng(sender.Width / 2) + 2, CLng(sender.height / 2) + 2, CLng(sekundenX) + 2, CLng(sekundenY) + 2)
             End If
 
-            e.Graphics.DrawLine(SchattenpenMinutenZeigerfarbe, CLng(sender.Width / 2) + 2, CLng(sender.height / 2) + 2, CLng(mno) + 2, CLng(mso) + 2)
-            e.Graphics.DrawLine(SchattenpenStundenZeigerfarbe, CLng(sender.Width / 2) + 2, CLng(sender.height / 2) + 2, CLng(hno) + 2, CLng(hso) + 2)
+            e.Graphics.DrawLine(SchattenpenMinutenZeigerfarbe, CLng(sender.Width / 2) + 2, CLng(sender.height / 2) + 2, CLng(minutenX) + 2, CLng(minutenY) + 2)
+            e.Graphics.DrawLine(SchattenpenStundenZeigerfarbe, CLng(sender.Width / 2) + 2, CLng(sender.height / 2) + 2, CLng(stundenX) + 2, CLng(stundenY) + 2)
         End If
 
-        If SekundenZeiger Then
-            e.Graphics.DrawLine(penSekundenZeigerfarbe, CLng(sender.Width / 2), CLng(sender.height / 2), CLng(sno), CLng(sso))
+        If m_SekundenZeiger Then
+            e.Graphics.DrawLine(penSekundenZeigerfarbe, CLng(sender.Width / 2), CLng(sender.height / 2), CLng(sekundenX), CLng(sekundenY))
         End If
 
 
-        e.Graphics.DrawLine(penMinutenZeigerFarbe, CLng(sender.Width / 2), CLng(sender.height / 2), CLng(mno), CLng(mso))
-        e.Graphics.DrawLine(penStundenzeigerFarbe, CLng(sender.Width / 2), CLng(sender.height / 2), CLng(hno), CLng(hso))
+        e.Graphics.DrawLine(penMinutenZeigerFarbe, CLng(sender.Width / 2), CLng(sender.height / 2), CLng(minutenX), CLng(minutenY))
+        e.Graphics.DrawLine(penStundenzeigerFarbe, CLng(sender.Width / 2), CLng(sender.height / 2), CLng(stundenX), CLng(stundenY))
 
-        ' The dot is centred with radius mittelpunktgroesse. Width 240 and size 4 give an 8 x 8
+        ' The dot is centred with radius m_MittelpunktGroesse. Width 240 and size 4 give an 8 x 8
         ' circle at (116, 116).
-        Dim brushMittelpunkt As New SolidBrush(mitellpunktfarbe)
-        e.Graphics.FillEllipse(brushMittelpunkt, sender.Width / 2 - mittelpunktgroesse, sender.Height / 2 - mittelpunktgroesse, (mittelpunktgroesse * 2), (mittelpunktgroesse * 2))
+        Dim brushMittelpunkt As New SolidBrush(m_MittelpunktFarbe)
+        e.Graphics.FillEllipse(brushMittelpunkt, sender.Width / 2 - m_MittelpunktGroesse, sender.Height / 2 - m_MittelpunktGroesse, (m_MittelpunktGroesse * 2), (m_MittelpunktGroesse * 2))
 
         penSekundenZeigerfarbe.Dispose()
         penMinutenZeigerFarbe.Dispose()

@@ -138,14 +138,12 @@ Partial Public Class frmSetup
 #Region "ComboBox"
 
     Private Sub cmbDigitalFarbenSytle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDigitalTextFarbenSytle.SelectedIndexChanged
-        Dim checkedFarbStyle As String = Me.cmbDigitalTextFarbenSytle.Text
-        Select Case checkedFarbStyle
+        Select Case Me.cmbDigitalTextFarbenSytle.Text
             Case "Standard"
                 m_DigitalSchriftFarbe = Color.Black
                 m_DigitalHintergrundFarbe = Color.Transparent
                 m_DigitalSchriftart = New Font("Arial", 55, FontStyle.Regular)
             Case Else
-                Dim ChangeFarben As String = Me.cmbDigitalTextFarbenSytle.Text
                 Dim item As ListViewItem
                 Dim gefunden As Boolean = False
                 Dim designdatei As String = ""
@@ -515,8 +513,7 @@ Partial Public Class frmSetup
 #Region "ComboBox"
 
     Private Sub cmbAnalogFarbenStyle_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAnalogFarbenStyle.SelectedIndexChanged
-        Dim checkedFarbStyle As String = Me.cmbAnalogFarbenStyle.Text
-        Select Case checkedFarbStyle
+        Select Case Me.cmbAnalogFarbenStyle.Text
             ' These six colours are the analog defaults and must match the six reset buttons
             ' above.
             Case "Standard"
@@ -527,7 +524,6 @@ Partial Public Class frmSetup
                 m_AnalogStundenzeigerFarbe = Color.Black
                 m_AnalogSekundenzeigerFarbe = Color.Black
             Case Else
-                Dim ChangeFarben As String = Me.cmbAnalogFarbenStyle.Text
                 Dim item As ListViewItem
                 Dim gefunden As Boolean = False
                 Dim designdatei As String = ""

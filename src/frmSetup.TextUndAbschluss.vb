@@ -64,21 +64,19 @@ Partial Public Class frmSetup
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
-        Dim Entscheidung As Boolean = True
-        ' Entscheidung is always True, so each test passes exactly when its bracketed expression
-        ' is True. The background image path is only checked while its checkbox is ticked. And
-        ' evaluates both sides, so File.Exists runs even when the box is unticked; for an empty or
-        ' malformed path it returns False rather than throwing.
-        If Entscheidung = (Not File.Exists(txtDigitalHindergrundbild.Text) And chkDigitaHintergrundbild.Checked) Then
+        ' The background image path is only checked while its checkbox is ticked. And evaluates
+        ' both sides, so File.Exists runs even when the box is unticked; for an empty or malformed
+        ' path it returns False rather than throwing.
+        If Not File.Exists(txtDigitalHindergrundbild.Text) And chkDigitaHintergrundbild.Checked Then
             MessageBox.Show("Das digitale Hintergrundbild existiert nicht!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
-        If Entscheidung = (Not File.Exists(txtAnalogHindergrundbild.Text) And chkAnalogHindergrundbild.Checked) Then
+        If Not File.Exists(txtAnalogHindergrundbild.Text) And chkAnalogHindergrundbild.Checked Then
             MessageBox.Show("Das analoge Hintergrundbild existiert nicht!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
         ' An empty alarm path is accepted; any other text must name an existing file.
-        If Entscheidung = (Not txtAnalogAlarm.Text = "" And Not File.Exists(txtAnalogAlarm.Text)) Then
+        If Not txtAnalogAlarm.Text = "" And Not File.Exists(txtAnalogAlarm.Text) Then
             MessageBox.Show("Der Pfad des Alarmsounds ist ungültig!", Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

@@ -34,7 +34,6 @@ Partial Public Class frmSetup
                 nudAnalogMinutenzeigerLänge.Value = 84
                 nudAnalogStundenzeigerLänge.Value = 75
             Case Else
-                Dim strStyle As String = cmbAnalogEinstellungenStyle.Text
                 Dim tmpStyle As ListViewItem
                 Dim blnFoundStyle As Boolean = False
                 Dim strGefundeneStylePfad As String = ""
@@ -131,7 +130,6 @@ Partial Public Class frmSetup
                     cmbDigitalTextFarbenSytle.Items.Add(objDesign.Name)
                     Dim tmpitem As ListViewItem = lstDigitalTextStyles.Items.Add(objDesign.Name)
                     tmpitem.SubItems.Add(strDigitalFile)
-                    tmpitem = Nothing
                 Catch
                 End Try
             Next
@@ -467,7 +465,6 @@ Partial Public Class frmSetup
                     cmbAnalogEinstellungenStyle.Items.Add(objDesign.Name)
                     Dim tmpitem As ListViewItem = lstAnalogEinstellungenStyles.Items.Add(objDesign.Name)
                     tmpitem.SubItems.Add(strAnalogFile)
-                    tmpitem = Nothing
                 Catch
                 End Try
             Next
@@ -485,7 +482,6 @@ Partial Public Class frmSetup
                     cmbAnalogFarbenStyle.Items.Add(objDesign.Name)
                     Dim tmpitem As ListViewItem = lstAnalogFarbenStyles.Items.Add(objDesign.Name)
                     tmpitem.SubItems.Add(strAnalogFile)
-                    tmpitem = Nothing
                 Catch
                 End Try
             Next

@@ -68,11 +68,7 @@ Public Class usPluginUhr
 
         ' The flags are read straight from My.Settings on each call, so a saved change takes
         ' effect from the next tick.
-        Dim alle15min As Boolean = My.Settings.AnalogUhrAlle15min
-        Dim alle30min As Boolean = My.Settings.AnalogUhrAlle30min
-        Dim alle45min As Boolean = My.Settings.AnalogUhrAlle45min
-        Dim alle60min As Boolean = My.Settings.AnalogUhrAlle60min
-        If alle15min Then
+        If My.Settings.AnalogUhrAlle15min Then
             ' Timer1 ticks every 500 ms, so second 0 is usually seen on two ticks, and Play is
             ' called on each of them.
             If Now.Minute = 15 And Now.Second = 0 Then
@@ -84,7 +80,7 @@ Public Class usPluginUhr
                 My.Computer.Audio.Play(My.Settings.AnalogUhrAlarm)
             End If
         End If
-        If alle30min Then
+        If My.Settings.AnalogUhrAlle30min Then
             If Now.Minute = 30 And Now.Second = 0 Then
 
 
@@ -92,7 +88,7 @@ Public Class usPluginUhr
                 My.Computer.Audio.Play(My.Settings.AnalogUhrAlarm)
             End If
         End If
-        If alle45min Then
+        If My.Settings.AnalogUhrAlle45min Then
             If Now.Minute = 45 And Now.Second = 0 Then
 
 
@@ -100,7 +96,7 @@ Public Class usPluginUhr
                 My.Computer.Audio.Play(My.Settings.AnalogUhrAlarm)
             End If
         End If
-        If alle60min Then
+        If My.Settings.AnalogUhrAlle60min Then
             ' The full hour is minute 0.
             If Now.Minute = 0 And Now.Second = 0 Then
 

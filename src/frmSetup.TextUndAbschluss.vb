@@ -85,9 +85,8 @@ Partial Public Class frmSetup
         ' nothing. Both clocks are stored before My.Settings.Save persists them.
         AnalogUhrWerteSichernOK()
         DigitalUhrWerteSichernOK()
-        ' 1 marks closing by OK, 0 marks cancel and 2 marks reset, so this value tells the three
-        ' exits apart.
-        m_WelcherVorgang = 1
+        ' usPluginUhr reads this value to tell the three exits apart.
+        m_WelcherVorgang = usPluginUhr.Vorgang.OK
         m_ÄnderungenGespeichert = True
         My.Settings.Save()
         Me.Close()
@@ -96,17 +95,17 @@ Partial Public Class frmSetup
 
     Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbbrechen.Click
         m_ÄnderungenGespeichert = False
-        m_WelcherVorgang = 0
+        m_WelcherVorgang = usPluginUhr.Vorgang.Abbrechen
         Me.Close()
     End Sub
 
     Private Sub btnEinstellungenZurücksetzen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEinstellungenZurücksetzen.Click
         ' Only the digital background checkbox is cleared here and nothing is saved. The reset is
-        ' signalled through m_WelcherVorgang = 2, and m_ÄnderungenGespeichert keeps its previous
-        ' value.
+        ' signalled through m_WelcherVorgang = Vorgang.Zurücksetzen, and m_ÄnderungenGespeichert
+        ' keeps its previous value.
         If MessageBox.Show("Möchten Sie für das Standardplugin alle Einstellungen zurücksetzen?", Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             chkDigitaHintergrundbild.Checked = False
-            m_WelcherVorgang = 2
+            m_WelcherVorgang = usPluginUhr.Vorgang.Zurücksetzen
             Me.Close()
         End If
     End Sub

@@ -649,11 +649,11 @@ Partial Public Class frmSetup
 
 #Region "Private Anmerkungen"
     ''' <summary>
-    ''' Resets the saved flag and the mode to 0 before loading both clocks.
+    ''' Resets the saved flag and the mode to Abbrechen before loading both clocks.
     ''' </summary>
     Private Sub StartWerte_Intialsieren()
         m_ÄnderungenGespeichert = False
-        m_WelcherVorgang = 0
+        m_WelcherVorgang = usPluginUhr.Vorgang.Abbrechen
         DigitalUhrWerte_Intialsieren()
         AnalogUhrWerte_Intialsieren()
     End Sub
